@@ -1,9 +1,11 @@
 ' Stand-in for the OLE DB classes that vip_edit calls, compiled in on non-Windows builds: Mono's
 ' System.Data.OleDb is not implemented and the Jet engine is a Windows DLL. The SQL is handed on to
 ' SQLite through Mono.Data.Sqlite, so vip.mdb is an SQLite file here. As in OLE DB, ? parameters
-' are bound by position, not by name.
+' are bound by position, not by name. Jet's Excel driver is stood in for by NPOI's .xls writer.
 Imports System.Data.Common
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
+Imports NPOI.HSSF.UserModel
 
 Namespace Global.System.Data.OleDb
 
@@ -99,10 +101,47 @@ Namespace Global.System.Data.OleDb
             Return inner
         End Function
 
+        ' SELECT ... INTO [Excel 8.0;DATABASE=file].[sheet] FROM ...: Jet's Excel driver writes the
+        ' result to a new workbook.
+        Private Shared ReadOnly ExcelInto As New Regex("^\s*SELECT\s+(?<columns>.*?)\s+INTO\s+\[Excel 8\.0;DATABASE=(?<file>[^\]]*)\]\.\[(?<sheet>[^\]]*)\]\s+(?<from>FROM\s.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+
         Public Overrides Function ExecuteNonQuery() As Integer
+            Dim excel As Match = ExcelInto.Match(CommandText)
             Using inner As SqliteCommand = CreateInner()
-                Return inner.ExecuteNonQuery()
+                If Not excel.Success Then Return inner.ExecuteNonQuery()
+                inner.CommandText = "SELECT " & excel.Groups("columns").Value & " " & excel.Groups("from").Value
+                Using reader As SqliteDataReader = inner.ExecuteReader()
+                    Return WriteWorkbook(reader, excel.Groups("file").Value, excel.Groups("sheet").Value)
+                End Using
             End Using
+        End Function
+
+        ' An Excel 97-2003 workbook with one sheet: the column names, then a row for each record,
+        ' numbers as numbers and text as text. Returns the number of records.
+        Private Shared Function WriteWorkbook(ByVal reader As DbDataReader, ByVal file As String, ByVal sheetName As String) As Integer
+            Dim workbook As New HSSFWorkbook
+            Dim sheet = workbook.CreateSheet(sheetName)
+            Dim header = sheet.CreateRow(0)
+            For i As Integer = 0 To reader.FieldCount - 1
+                header.CreateCell(i).SetCellValue(reader.GetName(i))
+            Next
+            Dim count As Integer = 0
+            While reader.Read()
+                count += 1
+                Dim row = sheet.CreateRow(count)
+                For i As Integer = 0 To reader.FieldCount - 1
+                    Dim value As Object = reader.GetValue(i)
+                    If TypeOf value Is String Then
+                        row.CreateCell(i).SetCellValue(CStr(value))
+                    ElseIf Not IsDBNull(value) Then
+                        row.CreateCell(i).SetCellValue(Convert.ToDouble(value))
+                    End If
+                Next
+            End While
+            Using stream As New IO.FileStream(file.Replace("\"c, IO.Path.DirectorySeparatorChar), IO.FileMode.CreateNew)
+                workbook.Write(stream)
+            End Using
+            Return count
         End Function
 
         Public Overrides Function ExecuteScalar() As Object
