@@ -51,8 +51,4 @@ Public Class ExportTests
         End Using
     End Sub
 
-    Private Shared Sub CloseDialog(ByVal dialog As Form)
-        dialog.Close()
-    End Sub
-
 End Class

@@ -203,8 +203,4 @@ Public Class MainWindowTests
         End Try
     End Sub
 
-    Private Shared Sub CloseDialog(ByVal dialog As Form)
-        dialog.Close()
-    End Sub
-
 End Class

@@ -53,6 +53,10 @@ Module Ui
         Return String.Join("", dialog.Controls.OfType(Of Label)().Select(Function(label) label.Text))
     End Function
 
+    Public Sub CloseDialog(ByVal dialog As Form)
+        dialog.Close()
+    End Sub
+
     ' Types text into an input box and presses OK; closes any other dialog.
     Public Function Typing(ByVal text As String) As Action(Of Form)
         Return Sub(dialog)
