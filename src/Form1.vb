@@ -162,7 +162,7 @@ Public Class Form1
     Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles DataGridView1.CellValidating
         If e.ColumnIndex = 6 Then
             ' Points may be left empty; anything else must be numeric.
-            If Not IsNumeric(e.FormattedValue) And Not e.FormattedValue = "" Then
+            If Not IsNumeric(e.FormattedValue) And Not e.FormattedValue.ToString = "" Then
                 e.Cancel = True
                 MsgBox("积分必须是数字。")
             End If

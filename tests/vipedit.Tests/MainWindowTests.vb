@@ -125,6 +125,14 @@ Public Class MainWindowTests
         Grid.EditingControl.Text = "张三"
         Grid.EndEdit()
         Assert.Equal("张三", CStr(Grid.Rows(0).Cells(2).Value))
+        Grid.CurrentCell = Grid.Rows(0).Cells(6)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = "120"
+        Grid.EndEdit()
+        Assert.Equal(120, CInt(Grid.Rows(0).Cells(6).Value))
+        form.Button5.PerformClick()
+        Restart()
+        Assert.Equal(120, CInt(Grid.Rows(0).Cells(6).Value))
 
         ' Mono parses the typed text before it raises CellValidating, so the event is raised here as
         ' the grid raises it on Windows.
