@@ -26,10 +26,7 @@ Public Class ExportTests
 
     <Fact>
     Public Sub Export_WritesEveryMemberToSheet1_AndReplacesAnExistingFile()
-        For Each name As String In {"张三", "李四"}
-            Click(form, "PictureBox2_Click")
-            CType(form.bs.Current, DataRowView)("name") = name
-        Next
+        AddMembers(form, "张三", "李四")
         CType(form.bs.Current, DataRowView)("jifen") = 12
         form.Button5.PerformClick()
         Dim file As String = Path.Combine(dataDirectory, "members.xls")

@@ -23,13 +23,6 @@ Public Class MainWindowTests
         Return Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(index).Value)).ToArray()
     End Function
 
-    Private Sub AddMembers(ByVal ParamArray names() As String)
-        For Each name As String In names
-            Click(form, "PictureBox2_Click")
-            CType(form.bs.Current, DataRowView)("name") = name
-        Next
-    End Sub
-
     Private Sub Restart()
         form.Dispose()
         form = Start(dataDirectory)
@@ -37,7 +30,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Start_ShowsTheMembersSavedOnClose_InTrialMode()
-        AddMembers("张三", "李四")
+        AddMembers(form, "张三", "李四")
         Click(form, "退出ToolStripMenuItem_Click")
         Assert.True(form.IsDisposed)
         shiyong = False
@@ -68,7 +61,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Delete_RemovesTheCurrentRow_AndNothingWithoutRows()
-        AddMembers("张三", "李四")
+        AddMembers(form, "张三", "李四")
         form.bs.Position = 0
         Click(form, "PictureBox3_Click")
         Assert.Equal({"李四"}, Column(2))
@@ -79,7 +72,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Search_MarksEveryMatch_AndEmptyInputChangesNothing()
-        AddMembers("王一", "李二", "王三", "赵四")
+        AddMembers(form, "王一", "李二", "王三", "赵四")
         WithDialogs(Sub() Click(form, "PictureBox1_Click_1"), Typing("王"))
         Assert.Equal({Color.Salmon, Color.White, Color.Salmon, Color.White}, Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) row.DefaultCellStyle.BackColor).ToArray())
         Assert.Equal(2, form.bs.Position)
@@ -90,7 +83,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Editing_OverlaysWriteTheirValueWhenTheCellIsLeft()
-        AddMembers("张三", "李四")
+        AddMembers(form, "张三", "李四")
         Dim cellLeft = Sub(col As Integer, row As Integer) Click(form, "DataGridView1_CellLeave", New DataGridViewCellEventArgs(col, row))
         Dim cellClick = Sub(col As Integer) Click(form, "DataGridView1_CellMouseClick", New DataGridViewCellMouseEventArgs(col, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
 
@@ -119,7 +112,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Editing_TypedTextIsKept_AndNonNumericPointsAreRefused()
-        AddMembers("")
+        AddMembers(form, "")
         Grid.CurrentCell = Grid.Rows(0).Cells(2)
         Grid.BeginEdit(True)
         Grid.EditingControl.Text = "张三"
@@ -149,7 +142,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub Save_WritesAddedChangedAndDeletedRows()
-        AddMembers("张三", "李四", "王五")
+        AddMembers(form, "张三", "李四", "王五")
         form.Button5.PerformClick()
         Assert.True(form.VipDataSet.vip.Cast(Of vipDataSet.vipRow)().All(Function(row) row.idid > 0))
         form.VipDataSet.vip(1).name = "李四四"

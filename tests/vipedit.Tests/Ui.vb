@@ -25,6 +25,14 @@ Module Ui
         form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, If(e, EventArgs.Empty)})
     End Sub
 
+    ' Adds a member for each name with 增加, as the user does, and types the name.
+    Public Sub AddMembers(ByVal form As Form1, ByVal ParamArray names() As String)
+        For Each name As String In names
+            Click(form, "PictureBox2_Click")
+            CType(form.bs.Current, DataRowView)("name") = name
+        Next
+    End Sub
+
     ' Runs action; each modal dialog that opens meanwhile is handed to answer. Returns the dialogs.
     Public Function WithDialogs(ByVal action As Action, ByVal answer As Action(Of Form)) As List(Of Form)
         Dim seen As New List(Of Form)
