@@ -136,7 +136,7 @@ Public Class Form1
             Dim currentCellDisplayRec As Rectangle = DataGridView1.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, True)
             DataGridView1.Controls.Item("DateTimePicker1").Size = New Size(currentCellDisplayRec.Width, currentCellDisplayRec.Height)
             DataGridView1.Controls.Item("DateTimePicker1").Location = New Point(currentCellDisplayRec.X, currentCellDisplayRec.Y)
-            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then DateTimePicker1.Value = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then DateTimePicker1.Value = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Else DateTimePicker1.Value = Now
 
         End If
         If e.ColumnIndex = 1 Then
@@ -145,7 +145,7 @@ Public Class Form1
             Dim currentCellDisplayRec As Rectangle = DataGridView1.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, True)
             DataGridView1.Controls.Item("Combozhekou").Size = New Size(currentCellDisplayRec.Width, currentCellDisplayRec.Height)
             DataGridView1.Controls.Item("Combozhekou").Location = New Point(currentCellDisplayRec.X, currentCellDisplayRec.Y)
-            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then Combozhekou.Text = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then Combozhekou.Text = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Else Combozhekou.Text = ""
 
         End If
         If e.ColumnIndex = 3 Then
@@ -154,7 +154,7 @@ Public Class Form1
             Dim currentCellDisplayRec As Rectangle = DataGridView1.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, True)
             DataGridView1.Controls.Item("Combosex").Size = New Size(currentCellDisplayRec.Width, currentCellDisplayRec.Height)
             DataGridView1.Controls.Item("Combosex").Location = New Point(currentCellDisplayRec.X, currentCellDisplayRec.Y)
-            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then Combosex.Text = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            If DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "" Then Combosex.Text = DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Else Combosex.Text = ""
 
         End If
     End Sub
@@ -199,8 +199,11 @@ Public Class Form1
         p.Connection = con
         p.CommandText = "SELECT   vipsn as VIP号,zhekou as 折扣,name as 姓名,sex as 性别,birthday as 生日,phone as 电话,jifen as 积分  INTO   [Excel 8.0;DATABASE=" & sf2.FileName & "].[Sheet1] FROM vip"
         con.Open()
-        p.ExecuteNonQuery()
-        con.Close()
+        Try
+            p.ExecuteNonQuery()
+        Finally
+            con.Close()
+        End Try
 
     End Sub
 

@@ -85,26 +85,35 @@ Public Class MainWindowTests
     Public Sub Editing_OverlaysWriteTheirValueWhenTheCellIsLeft()
         AddMembers(form, "张三", "李四")
         Dim cellLeft = Sub(col As Integer, row As Integer) Click(form, "DataGridView1_CellLeave", New DataGridViewCellEventArgs(col, row))
-        Dim cellClick = Sub(col As Integer) Click(form, "DataGridView1_CellMouseClick", New DataGridViewCellMouseEventArgs(col, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        Dim cellClick = Sub(col As Integer, row As Integer) Click(form, "DataGridView1_CellMouseClick", New DataGridViewCellMouseEventArgs(col, row, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
 
-        cellClick(3)
+        cellClick(3, 0)
         Assert.True(form.Combosex.Visible)
         Assert.Equal(Grid.GetCellDisplayRectangle(3, 0, True).Location, form.Combosex.Location)
         form.Combosex.Text = "女"
         cellLeft(3, 0)
-        cellClick(1)
+        cellClick(1, 0)
         form.Combozhekou.Text = "0.88"
         cellLeft(1, 0)
-        cellClick(4)
+        cellClick(4, 0)
         form.DateTimePicker1.Value = New Date(1990, 5, 6)
         cellLeft(4, 0)
         Assert.Equal({"0.88", "女", "1990-05-06"}, {1, 3, 4}.Select(Function(i) CStr(Grid.Rows(0).Cells(i).Value)).ToArray())
         Assert.False(form.Combosex.Visible)
 
-        ' A cell that the editor was not placed over keeps its value; a birthday of today is stored empty.
+        ' A cell that the editor was not placed over keeps its value.
         cellLeft(3, 1)
         Assert.Equal("", CStr(Grid.Rows(1).Cells(3).Value))
-        cellClick(4)
+
+        ' An empty cell stays empty when its editor is opened and left, whatever the last row edited held.
+        For Each col In {1, 3, 4}
+            cellClick(col, 1)
+            cellLeft(col, 1)
+        Next
+        Assert.Equal({"", "", ""}, {1, 3, 4}.Select(Function(i) CStr(Grid.Rows(1).Cells(i).Value)).ToArray())
+
+        ' A birthday of today is stored empty.
+        cellClick(4, 0)
         form.DateTimePicker1.Value = Now
         cellLeft(4, 0)
         Assert.Equal("", CStr(Grid.Rows(0).Cells(4).Value))
