@@ -215,7 +215,7 @@ Public Class Form1
 
     Private Sub PictureBox1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
 
-        Dim price, huiyuanxinxi, cxxinxi, desc As String
+        Dim huiyuanxinxi, cxxinxi As String
         Dim t, z As Integer
         For z = 1 To bs.Count
 
@@ -234,7 +234,7 @@ Public Class Form1
         For z = 1 To bs.Count
             Dim dbk1 As Data.DataRowView = CType(bs.Current, Data.DataRowView)
 
-            huiyuanxinxi = CStr(dbk1.Row("vipsn") & dbk1.Row("zhekou") & dbk1.Row("name") & dbk1.Row("sex") & dbk1.Row("birthday") & dbk1.Row("phone") & dbk1.Row("jifen"))
+            huiyuanxinxi = dbk1.Row("vipsn") & dbk1.Row("zhekou") & dbk1.Row("name") & dbk1.Row("sex") & dbk1.Row("birthday") & dbk1.Row("phone") & dbk1.Row("jifen")
 
             Try
                 If huiyuanxinxi.Contains(cxxinxi) Then
